@@ -463,7 +463,7 @@ Public Class Form1
             ' other.
             Dim ws As IXLWorksheet
             ws = wb.Worksheet(1)
-            Dim wcBg As IXLRangeBase
+            Dim wcBg As IXLCells
             ' The header row is colour-filled only in columns A to C, however many columns the
             ' table has.
             wcBg = wb.Worksheet(1).Cells("A1:C1")
