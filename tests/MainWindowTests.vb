@@ -25,7 +25,8 @@ Public Class MainWindowTests
         Dim table As DataTable = CType(main.dataGridView1.DataSource, DataTable)
         Assert.Equal({"Item", "Units"}, table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName))
         Assert.Equal(2, table.Rows.Count)
-        Assert.Equal("4", table.Rows(1)("Units"))
+        Assert.Equal(2, main.dataGridView1.Rows.Count)
+        Assert.Equal("4", main.dataGridView1.Rows(1).Cells("Units").Value)
         Assert.Equal(main.OpenFileDialog1.FileName, main.Label1.Text)
     End Sub
 

@@ -14,11 +14,10 @@ Public Class ToolTests
         Assert.True(main.updateCheck)
         Dim shown As Form5 = MyProject.Forms.Form5
         ClickCell(main.dataGridView1, 0, 2)
-        Dim sheet As DataTable = CType(main.dataGridView1.DataSource, DataTable)
-        Assert.Equal("12", sheet.Rows(2)(0))
+        Assert.Equal("12", main.dataGridView1.Rows(2).Cells(0).Value)
         Assert.True(shown.IsDisposed)
         ClickCell(main.dataGridView1, 0, 1)
-        Assert.Equal("Ink", sheet.Rows(1)(0))
+        Assert.Equal("Ink", main.dataGridView1.Rows(1).Cells(0).Value)
     End Sub
 
     <Fact>
