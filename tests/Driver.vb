@@ -12,19 +12,19 @@ Module Driver
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
             window.Dispose()
         Next
-        CloseWelcome(Sub() Return)
+        CloseWelcome()
         MyProject.Forms.Form1.Show()
         Return MyProject.Forms.Form1
     End Function
 
     ''' <summary>
-    ''' Has a new welcome window call shown and close as soon as it comes up.
+    ''' Has a new welcome window call shown, if given, and close as soon as it comes up.
     ''' </summary>
-    Sub CloseWelcome(shown As Action)
+    Sub CloseWelcome(Optional shown As Action = Nothing)
         MyProject.Forms.WelcomeForm = Nothing
         AddHandler MyProject.Forms.WelcomeForm.Shown,
             Sub(welcome, e)
-                shown()
+                shown?.Invoke()
                 CType(welcome, Form).Close()
             End Sub
     End Sub
@@ -49,7 +49,7 @@ Module Driver
     End Function
 
     ''' <summary>
-    ''' A main window with sheet 1 of a workbook of these rows loaded, as File > Open's OK does.
+    ''' A main window with sheet 1 of a workbook of these rows loaded.
     ''' </summary>
     Function WithSheet(ParamArray rows As Object()()) As Form1
         Dim main As Form1 = MainWindow()
@@ -57,6 +57,9 @@ Module Driver
         Return main
     End Function
 
+    ''' <summary>
+    ''' Loads sheet 1 of a workbook of these rows, as File > Open's OK does.
+    ''' </summary>
     Sub Open(main As Form1, rows As Object()())
         main.OpenFileDialog1.FileName = Workbook(rows)
         main.openFileDialog1_FileOk(main, New CancelEventArgs())
