@@ -31,18 +31,22 @@ Public Class Form1
         Label1.Text = OpenFileDialog1.FileName
 
         'define the default workbook and worksheet (1) becomes active regardless of order of worksheets
-        Using workbook As XLWorkbook = New XLWorkbook(PathInput)
-            ' Worksheet(Integer) picks the sheet by its 1-based position in the workbook.
-            Dim worksheet As IXLWorksheet = workbook.Worksheet(1)
-            'make a new table to dump data into
-            Dim dt As DataTable = New DataTable
-            ' Only the first row the enumeration yields becomes headers. Every later row becomes
-            ' data.
-            Dim firstRow As Boolean = True
+        ' The Try also covers opening the file, so a file that is not a readable xlsx shows the
+        ' message below.
+        Try
+            Using workbook As XLWorkbook = New XLWorkbook(PathInput)
+                ' Worksheet(Integer) picks the sheet by its 1-based position in the workbook.
+                Dim worksheet As IXLWorksheet = workbook.Worksheet(1)
+                'make a new table to dump data into
+                Dim dt As DataTable = New DataTable
+                ' Only the first row the enumeration yields becomes headers. Every later row becomes
+                ' data.
+                Dim firstRow As Boolean = True
+                ' Column number of the header row's first cell, from which data cells are placed.
+                Dim firstColumn As Integer
 
-            'Runs through the entirety of worksheet 1 from top to bottom and from 
-            '1st column to last based on # of filled cells
-            Try
+                'Runs through the entirety of worksheet 1 from top to bottom and from 
+                '1st column to last based on # of filled cells
                 ' The grid is rebound after every row, so a failure partway through leaves the
                 ' rows read so far on screen, including a blank row for the one that failed. An
                 ' empty worksheet yields no rows, so the grid stays cleared.
@@ -50,6 +54,7 @@ Public Class Form1
 
                     'checking to see if currently examined row is the first
                     If firstRow Then
+                        firstColumn = row.FirstCellUsed().Address.ColumnNumber
                         ' Header cell text becomes the column names. A repeated header text makes
                         ' Columns.Add throw, which ends the load with the message below.
                         For Each cell As IXLCell In row.Cells
@@ -61,27 +66,27 @@ Public Class Form1
                     Else
                         'Creates space for a new row right off of the bat
                         dt.Rows.Add()
-                        ' Values are placed by the order the cells are yielded, not by their
-                        ' column address. If a data row yields more cells than the header row did,
-                        ' colIndex passes the last column, indexing throws, and the catch shows
-                        ' the message.
+                        ' Only filled cells are yielded, so each value is placed by its column
+                        ' address, counted from the header row's first cell. A cell past the last
+                        ' header or before the first makes indexing throw, and the catch shows the
+                        ' message.
                         Dim colIndex As Integer = 0
                         'loops through cells in current row
                         For Each cell As IXLCell In row.Cells()
-                            'gets the columnn index of currently examined cell to add in data and subsequently
-                            'increases column index by 1 before next loop cycle
+                            'gets the columnn index of currently examined cell, counted from the header row's first cell,
+                            'to add in data
+                            colIndex = cell.Address.ColumnNumber - firstColumn
                             dt.Rows(dt.Rows.Count - 1)(colIndex) = cell.Value.ToString
-                            colIndex += 1
                         Next
                     End If
                     'Load completed dt datatable into datagridview dataGridView1
                     dataGridView1.DataSource = dt
                 Next
-            Catch ex As Exception
-                'display error to user
-                MessageBox.Show("Filetype is invalid or first row does not define columns of data properly")
-            End Try
-        End Using
+            End Using
+        Catch ex As Exception
+            'display error to user
+            MessageBox.Show("Filetype is invalid or first row does not define columns of data properly")
+        End Try
 
     End Sub
     ''' <summary>
@@ -134,6 +139,7 @@ Public Class Form1
                 'make a new table to dump data into
                 Dim dt As DataTable = New DataTable
                 Dim firstRow As Boolean = True
+                Dim firstColumn As Integer
 
                 'Runs through the entirety of worksheet 1 from top to bottom and from 
                 '1st column to last based on # of filled cells
@@ -142,6 +148,7 @@ Public Class Form1
 
                         'checking to see if currently examined row is the first
                         If firstRow Then
+                            firstColumn = row.FirstCellUsed().Address.ColumnNumber
                             For Each cell As IXLCell In row.Cells
                                 'load first row into datatable dt as datacolumns if first row
                                 dt.Columns.Add(cell.Value.ToString)
@@ -154,10 +161,10 @@ Public Class Form1
                             Dim colIndex As Integer = 0
                             'loops through cells in current row
                             For Each cell As IXLCell In row.Cells()
-                                'gets the columnn index of currently examined cell to add in data and subsequently
-                                'increases column index by 1 before next loop cycle
+                                'gets the columnn index of currently examined cell, counted from the header row's first cell,
+                                'to add in data
+                                colIndex = cell.Address.ColumnNumber - firstColumn
                                 dt.Rows(dt.Rows.Count - 1)(colIndex) = cell.Value.ToString
-                                colIndex += 1
                             Next
                         End If
                         'Load completed dt datatable into datagridview dataGridView1
@@ -185,16 +192,17 @@ Public Class Form1
         Label1.Text = OpenFileDialog1.FileName
 
         'define the workbook and worksheet (2) becomes active regardless of order of worksheets
-        Using workbook As XLWorkbook = New XLWorkbook(PathInput)
-            ' This Try starts after the workbook is opened. It covers the sheet lookup, which
-            ' throws when the workbook has fewer sheets than the requested position. In that case
-            ' the grid stays cleared.
-            Try
+        ' This Try starts before the workbook is opened, so a missing or unreadable file lands in
+        ' its catch. It covers the sheet lookup, which throws when the workbook has fewer sheets
+        ' than the requested position. In that case the grid stays cleared.
+        Try
+            Using workbook As XLWorkbook = New XLWorkbook(PathInput)
                 ' Position 2 means the second sheet in workbook order, not a sheet named 2.
                 Dim worksheet As IXLWorksheet = workbook.Worksheet(2)
                 'make a new table to dump data into
                 Dim dt As DataTable = New DataTable
                 Dim firstRow As Boolean = True
+                Dim firstColumn As Integer
 
                 'Runs through the entirety of worksheet 2 from top to bottom and from 
                 '1st column to last based on # of filled cells
@@ -203,6 +211,7 @@ Public Class Form1
 
                         'checking to see if currently examined row is the first
                         If firstRow Then
+                            firstColumn = row.FirstCellUsed().Address.ColumnNumber
                             For Each cell As IXLCell In row.Cells
                                 'load first row into datatable dt as datacolumns if first row
                                 dt.Columns.Add(cell.Value.ToString)
@@ -215,10 +224,10 @@ Public Class Form1
                             Dim colIndex As Integer = 0
                             'loops through cells in current row
                             For Each cell As IXLCell In row.Cells()
-                                'gets the columnn index of currently examined cell to add in data and subsequently
-                                'increases column index by 1 before next loop cycle
+                                'gets the columnn index of currently examined cell, counted from the header row's first cell,
+                                'to add in data
+                                colIndex = cell.Address.ColumnNumber - firstColumn
                                 dt.Rows(dt.Rows.Count - 1)(colIndex) = cell.Value.ToString
-                                colIndex += 1
                             Next
                         End If
                         'Load completed dt datatable into datagridview dataGridView1
@@ -228,10 +237,10 @@ Public Class Form1
                     'display error to user
                     MessageBox.Show("Filetype is invalid or first row does not define columns of data properly")
                 End Try
-            Catch ex As Exception
-                MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
-            End Try
-        End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
+        End Try
     End Sub
 
 
@@ -246,14 +255,15 @@ Public Class Form1
         Label1.Text = OpenFileDialog1.FileName
 
         'define the workbook and worksheet (3) becomes active regardless of order of worksheets
-        Using workbook As XLWorkbook = New XLWorkbook(PathInput)
-            Try
+        Try
+            Using workbook As XLWorkbook = New XLWorkbook(PathInput)
                 ' Position 3 means the third sheet in workbook order. A workbook with fewer sheets
                 ' lands in the outer catch.
                 Dim worksheet As IXLWorksheet = workbook.Worksheet(3)
                 'make a new table to dump data into
                 Dim dt As DataTable = New DataTable
                 Dim firstRow As Boolean = True
+                Dim firstColumn As Integer
 
                 'Runs through the entirety of worksheet 3 from top to bottom and from 
                 '1st column to last based on # of filled cells
@@ -262,6 +272,7 @@ Public Class Form1
 
                         'checking to see if currently examined row is the first
                         If firstRow Then
+                            firstColumn = row.FirstCellUsed().Address.ColumnNumber
                             For Each cell As IXLCell In row.Cells
                                 'load first row into datatable dt as datacolumns if first row
                                 dt.Columns.Add(cell.Value.ToString)
@@ -274,10 +285,10 @@ Public Class Form1
                             Dim colIndex As Integer = 0
                             'loops through cells in current row
                             For Each cell As IXLCell In row.Cells()
-                                'gets the columnn index of currently examined cell to add in data and subsequently
-                                'increases column index by 1 before next loop cycle
+                                'gets the columnn index of currently examined cell, counted from the header row's first cell,
+                                'to add in data
+                                colIndex = cell.Address.ColumnNumber - firstColumn
                                 dt.Rows(dt.Rows.Count - 1)(colIndex) = cell.Value.ToString
-                                colIndex += 1
                             Next
                         End If
                         'Load completed dt datatable into datagridview dataGridView1
@@ -287,10 +298,10 @@ Public Class Form1
                     'display error to user
                     MessageBox.Show("Filetype is invalid or first row does not define columns of data properly")
                 End Try
-            Catch ex As Exception
-                MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
-            End Try
-        End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
+        End Try
     End Sub
 
 
@@ -305,14 +316,15 @@ Public Class Form1
         Label1.Text = OpenFileDialog1.FileName
 
         'define the workbook and worksheet (4) becomes active regardless of order of worksheets
-        Using workbook As XLWorkbook = New XLWorkbook(PathInput)
-            Try
+        Try
+            Using workbook As XLWorkbook = New XLWorkbook(PathInput)
                 ' Position 4 means the fourth sheet in workbook order. A workbook with fewer
                 ' sheets lands in the outer catch.
                 Dim worksheet As IXLWorksheet = workbook.Worksheet(4)
                 'make a new table to dump data into
                 Dim dt As DataTable = New DataTable
                 Dim firstRow As Boolean = True
+                Dim firstColumn As Integer
 
                 'Runs through the entirety of worksheet 4 from top to bottom and from 
                 '1st column to last based on # of filled cells
@@ -321,6 +333,7 @@ Public Class Form1
 
                         'checking to see if currently examined row is the first
                         If firstRow Then
+                            firstColumn = row.FirstCellUsed().Address.ColumnNumber
                             For Each cell As IXLCell In row.Cells
                                 'load first row into datatable dt as datacolumns if first row
                                 dt.Columns.Add(cell.Value.ToString)
@@ -333,10 +346,10 @@ Public Class Form1
                             Dim colIndex As Integer = 0
                             'loops through cells in current row
                             For Each cell As IXLCell In row.Cells()
-                                'gets the columnn index of currently examined cell to add in data and subsequently
-                                'increases column index by 1 before next loop cycle
+                                'gets the columnn index of currently examined cell, counted from the header row's first cell,
+                                'to add in data
+                                colIndex = cell.Address.ColumnNumber - firstColumn
                                 dt.Rows(dt.Rows.Count - 1)(colIndex) = cell.Value.ToString
-                                colIndex += 1
                             Next
                         End If
                         'Load completed dt datatable into datagridview dataGridView1
@@ -346,10 +359,10 @@ Public Class Form1
                     'display error to user
                     MessageBox.Show("Filetype is invalid or first row does not define columns of data properly")
                 End Try
-            Catch ex As Exception
-                MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
-            End Try
-        End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
+        End Try
     End Sub
 
 
@@ -364,14 +377,15 @@ Public Class Form1
         Label1.Text = OpenFileDialog1.FileName
 
         'define the workbook and worksheet (5) becomes active regardless of order of worksheets
-        Using workbook As XLWorkbook = New XLWorkbook(PathInput)
-            Try
+        Try
+            Using workbook As XLWorkbook = New XLWorkbook(PathInput)
                 ' Position 5 means the fifth sheet in workbook order. A workbook with fewer sheets
                 ' lands in the outer catch.
                 Dim worksheet As IXLWorksheet = workbook.Worksheet(5)
                 'make a new table to dump data into
                 Dim dt As DataTable = New DataTable
                 Dim firstRow As Boolean = True
+                Dim firstColumn As Integer
 
                 'Runs through the entirety of worksheet 5 from top to bottom and from 
                 '1st column to last based on # of filled cells
@@ -380,6 +394,7 @@ Public Class Form1
 
                         'checking to see if currently examined row is the first
                         If firstRow Then
+                            firstColumn = row.FirstCellUsed().Address.ColumnNumber
                             For Each cell As IXLCell In row.Cells
                                 'load first row into datatable dt as datacolumns if first row
                                 dt.Columns.Add(cell.Value.ToString)
@@ -392,10 +407,10 @@ Public Class Form1
                             Dim colIndex As Integer = 0
                             'loops through cells in current row
                             For Each cell As IXLCell In row.Cells()
-                                'gets the columnn index of currently examined cell to add in data and subsequently
-                                'increases column index by 1 before next loop cycle
+                                'gets the columnn index of currently examined cell, counted from the header row's first cell,
+                                'to add in data
+                                colIndex = cell.Address.ColumnNumber - firstColumn
                                 dt.Rows(dt.Rows.Count - 1)(colIndex) = cell.Value.ToString
-                                colIndex += 1
                             Next
                         End If
                         'Load completed dt datatable into datagridview dataGridView1
@@ -405,19 +420,19 @@ Public Class Form1
                     'display error to user
                     MessageBox.Show("Filetype is invalid or first row does not define columns of data properly")
                 End Try
-            Catch ex As Exception
-                MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
-            End Try
-        End Using
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("Worksheet page not found, try a different spreadsheet file")
+        End Try
     End Sub
     ''' <summary>
     ''' Every click clears updateCheck and closes Form5, whether or not a value was written.
     ''' </summary>
     Private Sub dataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView1.CellClick
         Dim sValue As String = ""
-        If updateCheck = True Then
+        If updateCheck = True AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
             ' RowIndex and ColumnIndex come from the clicked cell. The value replaces whatever the
-            ' cell held.
+            ' cell held. A header click has an index of -1 and writes nothing.
             dataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Form5.result
         End If
         updateCheck = False
@@ -438,8 +453,8 @@ Public Class Form1
         'Save a File
         Dim dt As New DataTable()
         ' TryCast yields Nothing when the grid is not bound to a DataTable, for example after New
-        ' Blank Sheet.
-        dt = TryCast(dataGridView1.DataSource, DataTable)
+        ' Blank Sheet. The empty table above is then saved.
+        dt = If(TryCast(dataGridView1.DataSource, DataTable), dt)
 
         Dim Saver As SaveFileDialog = New SaveFileDialog()
         ' CreatePrompt asks the user to confirm before creating a file that does not yet exist.

@@ -101,6 +101,18 @@ Module Driver
     End Function
 
     ''' <summary>
+    ''' File > Save through Mono's save dialog, with path typed in and its create prompt confirmed.
+    ''' </summary>
+    Sub SaveAs(main As Form1, path As String)
+        Answering(Sub() main.SaveToolStripMenuItem.PerformClick(),
+                  Sub(dialog)
+                      dialog.Controls.OfType(Of ComboBox).Single(Function(box) box.Text = "defaultspreadsheet").Text = path
+                      Click(dialog, "Save")
+                  End Sub,
+                  Sub(question) Click(question, "OK"))
+    End Sub
+
+    ''' <summary>
     ''' Clicks the button of a dialog or message box that has this text.
     ''' </summary>
     Sub Click(dialog As Form, text As String)

@@ -18,6 +18,14 @@ Public Class ToolTests
         Assert.True(shown.IsDisposed)
         ClickCell(main.dataGridView1, 0, 1)
         Assert.Equal("Ink", main.dataGridView1.Rows(1).Cells(0).Value)
+        ' A header click, of a column or of a row, writes nothing and disarms. Mono's grid raises
+        ' no CellClick for it, so the handler is called as .NET's grid calls it.
+        Dim cellClick As Reflection.MethodInfo = GetType(Form1).GetMethod("dataGridView1_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        options.CalculateButton.PerformClick()
+        cellClick.Invoke(main, {main.dataGridView1, New DataGridViewCellEventArgs(0, -1)})
+        options.CalculateButton.PerformClick()
+        cellClick.Invoke(main, {main.dataGridView1, New DataGridViewCellEventArgs(-1, 1)})
+        Assert.False(main.updateCheck)
     End Sub
 
     <Fact>
