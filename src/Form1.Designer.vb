@@ -28,14 +28,14 @@ Partial Class Form1
         Me.Button4 = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NewBlankSheetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
-        Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExitToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ViewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BackToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NavigateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.WorksheetsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Worksheet1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Worksheet2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Worksheet3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -91,7 +91,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.NavigateToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(836, 24)
@@ -100,16 +100,16 @@ Partial Class Form1
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BackToolStripMenuItem, Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.ExitToolStripMenuItem, Me.ExitToolStripMenuItem1, Me.ExitToolStripMenuItem2})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewBlankSheetToolStripMenuItem, Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.ToolStripSeparator1, Me.AboutToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
         '
-        'BackToolStripMenuItem
+        'NewBlankSheetToolStripMenuItem
         '
-        Me.BackToolStripMenuItem.Name = "BackToolStripMenuItem"
-        Me.BackToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
-        Me.BackToolStripMenuItem.Text = "New Blank Sheet"
+        Me.NewBlankSheetToolStripMenuItem.Name = "NewBlankSheetToolStripMenuItem"
+        Me.NewBlankSheetToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.NewBlankSheetToolStripMenuItem.Text = "New Blank Sheet"
         '
         'OpenToolStripMenuItem
         '
@@ -123,36 +123,36 @@ Partial Class Form1
         Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
         Me.SaveToolStripMenuItem.Text = "Save"
         '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(159, 6)
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.AboutToolStripMenuItem.Text = "About"
+        '
         'ExitToolStripMenuItem
         '
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
-        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(159, 6)
+        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'ExitToolStripMenuItem1
+        'NavigateToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem1.Name = "ExitToolStripMenuItem1"
-        Me.ExitToolStripMenuItem1.Size = New System.Drawing.Size(162, 22)
-        Me.ExitToolStripMenuItem1.Text = "About"
+        Me.NavigateToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WorksheetsToolStripMenuItem})
+        Me.NavigateToolStripMenuItem.Name = "NavigateToolStripMenuItem"
+        Me.NavigateToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
+        Me.NavigateToolStripMenuItem.Text = "Navigate"
         '
-        'ExitToolStripMenuItem2
+        'WorksheetsToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem2.Name = "ExitToolStripMenuItem2"
-        Me.ExitToolStripMenuItem2.Size = New System.Drawing.Size(162, 22)
-        Me.ExitToolStripMenuItem2.Text = "Exit"
-        '
-        'ViewToolStripMenuItem
-        '
-        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BackToolStripMenuItem1})
-        Me.ViewToolStripMenuItem.Name = "ViewToolStripMenuItem"
-        Me.ViewToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
-        Me.ViewToolStripMenuItem.Text = "Navigate"
-        '
-        'BackToolStripMenuItem1
-        '
-        Me.BackToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Worksheet1ToolStripMenuItem, Me.Worksheet2ToolStripMenuItem, Me.Worksheet3ToolStripMenuItem, Me.Worksheet4ToolStripMenuItem, Me.Worksheet5ToolStripMenuItem})
-        Me.BackToolStripMenuItem1.Name = "BackToolStripMenuItem1"
-        Me.BackToolStripMenuItem1.Size = New System.Drawing.Size(135, 22)
-        Me.BackToolStripMenuItem1.Text = "Worksheets"
+        Me.WorksheetsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Worksheet1ToolStripMenuItem, Me.Worksheet2ToolStripMenuItem, Me.Worksheet3ToolStripMenuItem, Me.Worksheet4ToolStripMenuItem, Me.Worksheet5ToolStripMenuItem})
+        Me.WorksheetsToolStripMenuItem.Name = "WorksheetsToolStripMenuItem"
+        Me.WorksheetsToolStripMenuItem.Size = New System.Drawing.Size(135, 22)
+        Me.WorksheetsToolStripMenuItem.Text = "Worksheets"
         '
         'Worksheet1ToolStripMenuItem
         '
@@ -254,13 +254,13 @@ Partial Class Form1
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewBlankSheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NavigateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BackToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WorksheetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Worksheet1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Worksheet2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -268,7 +268,7 @@ Partial Class Form1
     Friend WithEvents Worksheet4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Worksheet5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents ExitToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
 

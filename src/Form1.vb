@@ -113,7 +113,7 @@ Public Class Form1
         OpenFileDialog1.ShowDialog()
     End Sub
 
-    Private Sub BackToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackToolStripMenuItem.Click
+    Private Sub NewBlankSheetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewBlankSheetToolStripMenuItem.Click
         'deletes data in table and also resets it for use with a blank sheet (same function as toolstriptool "new")
         dataGridView1.DataSource = Nothing
         ' Clearing the path means the worksheet menu items have no file to open until one is
@@ -438,13 +438,10 @@ Public Class Form1
         updateCheck = False
         Form5.Close()
     End Sub
-    Private Sub ExitToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem2.Click
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
-    ''' <summary>
-    ''' This item's menu text is "About". ExitToolStripMenuItem2 is the one that closes the form.
-    ''' </summary>
-    Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
         'Open About Page
         About.Show()
 

@@ -62,7 +62,7 @@ Public Class MainWindowTests
     <Fact>
     Sub NewBlankSheetClearsTheGridAndTheFileName()
         Dim main As Form1 = WithSheet({"Item"}, {"Pens"})
-        main.BackToolStripMenuItem.PerformClick()
+        main.NewBlankSheetToolStripMenuItem.PerformClick()
         Assert.Null(main.dataGridView1.DataSource)
         Assert.Equal("", main.OpenFileDialog1.FileName)
         Dim message As String = MessageOf(Sub() main.Worksheet2ToolStripMenuItem.PerformClick())
@@ -83,7 +83,7 @@ Public Class MainWindowTests
             Assert.Equal(XLColor.Yellow, ws.Cell("A3").Style.Fill.BackgroundColor)
             Assert.NotEqual(XLColor.DarkGreen, ws.Cell("D1").Style.Fill.BackgroundColor)
         End Using
-        main.BackToolStripMenuItem.PerformClick()
+        main.NewBlankSheetToolStripMenuItem.PerformClick()
         SaveAs(main, path)
         Using saved As New XLWorkbook(path)
             Assert.Null(saved.Worksheet("Customers").RangeUsed())
@@ -93,11 +93,11 @@ Public Class MainWindowTests
     <Fact>
     Sub AboutShowsTheVersionAndExitCloses()
         Dim main As Form1 = MainWindow()
-        main.ExitToolStripMenuItem1.PerformClick()
+        main.AboutToolStripMenuItem.PerformClick()
         Assert.True(MyProject.Forms.About.Visible)
         Assert.Equal("Version " & GetType(Form1).Assembly.GetName().Version.ToString, MyProject.Forms.About.Label2.Text)
         MyProject.Forms.About.Close()
-        main.ExitToolStripMenuItem2.PerformClick()
+        main.ExitToolStripMenuItem.PerformClick()
         Assert.True(main.IsDisposed)
     End Sub
 End Class
