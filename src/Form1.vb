@@ -429,7 +429,6 @@ Public Class Form1
     ''' Every click clears updateCheck and closes Form5, whether or not a value was written.
     ''' </summary>
     Private Sub dataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView1.CellClick
-        Dim sValue As String = ""
         If updateCheck = True AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
             ' RowIndex and ColumnIndex come from the clicked cell. The value replaces whatever the
             ' cell held. A header click has an index of -1 and writes nothing.
@@ -478,31 +477,28 @@ Public Class Form1
             Dim wcBg As IXLCells
             ' The header row is colour-filled only in columns A to C, however many columns the
             ' table has.
-            wcBg = wb.Worksheet(1).Cells("A1:C1")
+            wcBg = ws.Cells("A1:C1")
             wcBg.Style.Fill.BackgroundColor = XLColor.DarkGreen
 
             ' There is one band per data row. The header occupies sheet row 1, so data row i sits
             ' on sheet row i + 1.
-            Dim rowVar As Integer = dt.Rows.Count
-            For i As Integer = 1 To rowVar
+            For i As Integer = 1 To dt.Rows.Count
                 ' For example, i = 1 gives "A2:C2" and i = 2 gives "A3:C3".
                 Dim rangeIterateRows As String = String.Format("A{0}:C{0}", (i + 1))
                 ' Odd i, which falls on even sheet rows, is GreenYellow and even i is Yellow, so
                 ' bands alternate starting with GreenYellow under the header.
                 If i Mod 2 <> 0 Then
                     'Selects every 2 rows and colors them green accordingly
-                    wcBg = wb.Worksheet(1).Cells(rangeIterateRows)
+                    wcBg = ws.Cells(rangeIterateRows)
                     wcBg.Style.Fill.BackgroundColor = XLColor.GreenYellow
                 Else
-                    wcBg = wb.Worksheet(1).Cells(rangeIterateRows)
+                    wcBg = ws.Cells(rangeIterateRows)
                     wcBg.Style.Fill.BackgroundColor = XLColor.Yellow
                 End If
             Next
 
-            Dim wsAdjust As IXLWorksheet
-            wsAdjust = wb.Worksheet(1)
             ' This runs after all values and fills are written, so widths fit the saved contents.
-            wsAdjust.Columns().AdjustToContents()
+            ws.Columns().AdjustToContents()
 
             ' Save the workbook
             wb.SaveAs(Saver.InitialDirectory & Saver.FileName)
